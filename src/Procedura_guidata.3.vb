@@ -1,0 +1,5 @@
+Partial Public Class Procedura_guidata
+
+    Inherits System.Windows.Forms.Form
+
+End Class
