@@ -95,7 +95,7 @@ Partial Public Class Procedura_guidata
 
     End Sub
 
-    Private Sub ComboBoxRitrasmissione_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxRitrasmissione.SelectedIndexChanged
+    Private Sub ComboBoxRitrasmissione_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxRitrasmissione.SelectedIndexChanged, ComboBoxFaseRitrasmessa.SelectedIndexChanged
         AggiornaLimiti()
     End Sub
 
@@ -323,6 +323,10 @@ Partial Public Class Procedura_guidata
         ' unchanged. Convert.ToString on a Decimal uses the current culture's decimal separator.
         Me.TextBoxCutoffCurrent.Text = Convert.ToString(Me.NumericUpDownCutOffCurrent.Value * NumericUpDownTARatio.Value / 5)
 
+    End Sub
+
+    Private Sub NumericUpDownCutOffCurrent_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericUpDownCutOffCurrent.ValueChanged
+        Me.TextBoxCutoffCurrent.Text = Convert.ToString(Me.NumericUpDownCutOffCurrent.Value * NumericUpDownTARatio.Value / 5)
     End Sub
 
     Private Sub aggiornaPaginaConfigurazione()
@@ -671,7 +675,7 @@ Partial Public Class Procedura_guidata
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         ' Both load buttons stay disabled while receiveModbus runs and are re-enabled in both
         ' outcomes.
         btnLoadFile.Enabled = False

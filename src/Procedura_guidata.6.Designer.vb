@@ -39,36 +39,37 @@ Partial Class Procedura_guidata
     Friend WithEvents LinguaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ButtonHome As System.Windows.Forms.Button
     Friend WithEvents ControllaAggiornamentoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents TabPage13 As Controlli.DratefenTabPage
-    Friend WithEvents TabPage14 As Controlli.DratefenTabPage
-    Friend WithEvents TabPage15 As Controlli.DratefenTabPage
-    Friend WithEvents GroupBox17 As Controlli.DratefenGroupBox
-    Friend WithEvents GroupBox18 As Controlli.DratefenGroupBox
-    Friend WithEvents TabPage16 As Controlli.DratefenTabPage
-    Friend WithEvents GroupBox19 As Controlli.DratefenGroupBox
-    Friend WithEvents TabPage17 As Controlli.DratefenTabPage
+    Friend WithEvents TabPage13 As EasyS203TAD.DratefenTabPage
+    Friend WithEvents TabPage14 As EasyS203TAD.DratefenTabPage
+    Friend WithEvents TabPage15 As EasyS203TAD.DratefenTabPage
+    Friend WithEvents GroupBox17 As EasyS203TAD.DratefenGroupBox
+    Friend WithEvents GroupBox18 As EasyS203TAD.DratefenGroupBox
+    Friend WithEvents TabPage16 As EasyS203TAD.DratefenTabPage
+    Friend WithEvents GroupBox19 As EasyS203TAD.DratefenGroupBox
+    Friend WithEvents TabPage17 As EasyS203TAD.DratefenTabPage
     Friend WithEvents TrackBar1 As Controlli.DratefenTrackBar
-    Friend WithEvents TabPage18 As Controlli.DratefenTabPage
-    Friend WithEvents GroupBox20 As Controlli.DratefenGroupBox
-    Friend WithEvents GroupBox21 As Controlli.DratefenGroupBox
-    Friend WithEvents TabPage19 As Controlli.DratefenTabPage
-    Friend WithEvents GroupBox22 As Controlli.DratefenGroupBox
-    Friend WithEvents TabPage20 As Controlli.DratefenTabPage
-    Friend WithEvents GroupBox23 As Controlli.DratefenGroupBox
-    Friend WithEvents GroupBox24 As Controlli.DratefenGroupBox
+    Friend WithEvents TabPage18 As EasyS203TAD.DratefenTabPage
+    Friend WithEvents GroupBox20 As EasyS203TAD.DratefenGroupBox
+    Friend WithEvents GroupBox21 As EasyS203TAD.DratefenGroupBox
+    Friend WithEvents TabPage19 As EasyS203TAD.DratefenTabPage
+    Friend WithEvents GroupBox22 As EasyS203TAD.DratefenGroupBox
+    Friend WithEvents TabPage20 As EasyS203TAD.DratefenTabPage
+    Friend WithEvents GroupBox23 As EasyS203TAD.DratefenGroupBox
+    Friend WithEvents GroupBox24 As EasyS203TAD.DratefenGroupBox
     Friend WithEvents TrackBar2 As Controlli.DratefenTrackBar
-    Friend WithEvents TabPage21 As Controlli.DratefenTabPage
-    Friend WithEvents GroupBox25 As Controlli.DratefenGroupBox
-    Friend WithEvents GroupBox26 As Controlli.DratefenGroupBox
-    Friend WithEvents TabPage22 As Controlli.DratefenTabPage
-    Friend WithEvents GroupBox27 As Controlli.DratefenGroupBox
-    Friend WithEvents GroupBox28 As Controlli.DratefenGroupBox
-    Friend WithEvents TabPage23 As Controlli.DratefenTabPage
-    Friend WithEvents GroupBox29 As Controlli.DratefenGroupBox
-    Friend WithEvents GroupBox30 As Controlli.DratefenGroupBox
-    Friend WithEvents GroupBox31 As Controlli.DratefenGroupBox
-    Friend WithEvents GroupBox32 As Controlli.DratefenGroupBox
-    Friend WithEvents GroupBox33 As Controlli.DratefenGroupBox
+    Friend WithEvents TabPage21 As EasyS203TAD.DratefenTabPage
+    Friend WithEvents GroupBox25 As EasyS203TAD.DratefenGroupBox
+    Friend WithEvents GroupBox26 As EasyS203TAD.DratefenGroupBox
+    Friend WithEvents TabPage22 As EasyS203TAD.DratefenTabPage
+    Friend WithEvents GroupBox27 As EasyS203TAD.DratefenGroupBox
+    Friend WithEvents GroupBox28 As EasyS203TAD.DratefenGroupBox
+    Friend WithEvents TabPage23 As EasyS203TAD.DratefenTabPage
+    Friend WithEvents GroupBox29 As EasyS203TAD.DratefenGroupBox
+    Friend WithEvents GroupBox30 As EasyS203TAD.DratefenGroupBox
+    Friend WithEvents GroupBox31 As EasyS203TAD.DratefenGroupBox
+    Friend WithEvents GroupBox32 As EasyS203TAD.DratefenGroupBox
+    Friend WithEvents GroupBox33 As EasyS203TAD.DratefenGroupBox
     Friend WithEvents FileToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ExitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
 End Class

@@ -19,7 +19,7 @@ Partial Public Class Procedura_guidata
     ''' </summary>
     Public Function sendModbus(ByRef pBar1 As System.Windows.Forms.ProgressBar, Optional ByVal sh As Boolean = True) As Boolean
 
-        Dim readData(-1) As Byte
+        Dim readData(-1) As Integer
         Dim tmpArray(-1) As Integer
         Dim h64 As Long
 

@@ -532,7 +532,7 @@ Partial Public Class Procedura_guidata
 
 #End Region
 
-    Private Sub btnBootLoader_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBootLoader.Click
+    Private Sub btnBootLoader_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBootLoader.Click, ButtonFWUpdateNoconnection.Click
         Try
 
             Dim fullName As String = Application.StartupPath + "\" + "SerialBootloader.exe"
@@ -590,7 +590,7 @@ Partial Public Class Procedura_guidata
             For n = 0 To nome_porte_com.Length - 1
                 If checkConnected() Then
                     txtStato.Text = My.Resources.StNonConnesso
-                    Return False
+                    Return True
                 End If
             Next
         End If
