@@ -1,6 +1,4 @@
 Imports System.IO
-Imports System.Net
-Imports System.Net.Sockets
 Imports System.Threading
 Imports EasyS203TAD
 
@@ -8,7 +6,7 @@ Imports EasyS203TAD
 
 ''' <summary>
 ''' Runs the wizard as the program shows it, with the meter stand-in on a free loopback port
-''' named COM1, and answers its message dialogs as a user would.
+''' named COM1, and answers its dialogs as a user would.
 ''' </summary>
 Public Class Wizard
     Implements IDisposable
@@ -17,38 +15,79 @@ Public Class Wizard
     Public ReadOnly Meter As Global.Meter.MeterServer
     Public ReadOnly Messages As New List(Of String)
     Public ReadOnly Folder As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
-    ''' <summary>The answer given to the next questions: OK when True, Cancel when False.</summary>
+    ''' <summary>The answer given to questions: OK when True, Cancel when False.</summary>
     Public Answer As Boolean = True
+    ''' <summary>The file name typed into the next open or save dialog.</summary>
+    Public FileName As String
     Private ReadOnly seen As New HashSet(Of Form)
-    Private WithEvents watcher As New Windows.Forms.Timer With {.Interval = 50}
+    Private running As Boolean = True
 
-    Sub New(Optional fwCode As Integer = 2650, Optional startMeter As Boolean = True)
+    Sub New(Optional fwCode As Integer = 2650)
         Directory.CreateDirectory(Folder)
-        Dim l As New TcpListener(IPAddress.Loopback, 0)
-        l.Start()
-        Dim port As Integer = CType(l.LocalEndpoint, IPEndPoint).Port
-        l.Stop()
-        Meter = New Global.Meter.MeterServer(port, 1, fwCode)
-        If startMeter Then Meter.Start()
-        Environment.SetEnvironmentVariable("CONTROLLI_PORTS", "COM1=127.0.0.1:" & port)
+        ' The program looks for its files beside the running exe, here the test host.
+        For Each n In {"default.s203tad", "SerialBootloader.exe"}
+            File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, n), Path.Combine(Application.StartupPath, n), True)
+        Next
+        Meter = New Global.Meter.MeterServer(0, 1, fwCode)
+        Meter.Start()
+        Environment.SetEnvironmentVariable("CONTROLLI_PORTS", "COM1=127.0.0.1:" & Meter.Port)
         F = New Procedura_guidata()
         F.inifile = Path.Combine(Folder, "Easy S203TAD.ini")
-        watcher.Start()
+        Dim answerer As New Thread(AddressOf AnswerDialogs) With {.IsBackground = True}
+        answerer.Start()
         F.Show()
-        Pump(100)
+        Pump(700)
     End Sub
 
-    Private Sub Answer_Tick(sender As Object, e As EventArgs) Handles watcher.Tick
-        For Each d In Application.OpenForms.OfType(Of frmVisualizzaMessaggio)().ToList()
-            If d.Visible AndAlso seen.Add(d) Then
-                Messages.Add(d.lblMessaggio.Text)
-                If Answer Or Not d.btnAnnulla.Visible Then d.btnOK.PerformClick() Else d.btnAnnulla.PerformClick()
-            End If
-        Next
+    ''' <summary>
+    ''' Watches for the dialogs the wizard opens. It runs on its own thread, since Mono's folder
+    ''' dialog runs no timers of the form's thread, and answers each through BeginInvoke.
+    ''' </summary>
+    Private Sub AnswerDialogs()
+        While running
+            Thread.Sleep(50)
+            Try
+                For Each d In Application.OpenForms.Cast(Of Form).ToList()
+                    If d IsNot F AndAlso d.Visible AndAlso d.IsHandleCreated AndAlso seen.Add(d) Then d.BeginInvoke(Sub() Answer_Dialog(d))
+                Next
+            Catch
+            End Try
+        End While
     End Sub
+
+    Private Sub Answer_Dialog(d As Form)
+        Dim all = Controls(d)
+        If TypeOf d Is frmVisualizzaMessaggio Then
+            Dim m = CType(d, frmVisualizzaMessaggio)
+            Messages.Add(m.lblMessaggio.Text)
+            If Answer Or Not m.btnAnnulla.Visible Then m.btnOK.PerformClick() Else m.btnAnnulla.PerformClick()
+        ElseIf TypeOf d Is frmSelezioneLinguaggio Then
+            CType(d, frmSelezioneLinguaggio).cmbL.SelectedIndex = 0
+            CType(d, frmSelezioneLinguaggio).btnOK.PerformClick()
+        Else
+            ' A file dialog gets FileName typed in; the folder dialog, which opens on the working
+            ' folder, gets its first subfolder chosen.
+            Dim tree = all.OfType(Of TreeView).FirstOrDefault()
+            If tree Is Nothing Then
+                all.OfType(Of ComboBox).Last(Function(c) c.GetType() Is GetType(ComboBox)).Text = FileName
+            Else
+                tree.SelectedNode.Expand()
+                tree.SelectedNode = tree.SelectedNode.Nodes(0)
+            End If
+            all.OfType(Of Button).First(Function(b) b.Text <> "Cancel" AndAlso b.Text <> "Help" AndAlso b.Text <> "Make New Folder").PerformClick()
+        End If
+    End Sub
+
+    Private Shared Function Controls(c As Control) As List(Of Control)
+        Dim l As New List(Of Control) From {c}
+        For Each k As Control In c.Controls
+            l.AddRange(Controls(k))
+        Next
+        Return l
+    End Function
 
     ''' <summary>Pumps the message loop until cond holds; False when time runs out.</summary>
-    Function WaitFor(cond As Func(Of Boolean), Optional ms As Integer = 15000) As Boolean
+    Function WaitFor(cond As Func(Of Boolean), Optional ms As Integer = 20000) As Boolean
         Dim sw = Diagnostics.Stopwatch.StartNew()
         Do
             Application.DoEvents()
@@ -63,30 +102,30 @@ Public Class Wizard
     End Sub
 
     ''' <summary>The wizard's screen: the index of the page shown, as Schermata counts.</summary>
-    ReadOnly Property Screen As Integer
+    ReadOnly Property Screen As Procedura_guidata.Schermata
         Get
-            Return Array.IndexOf(Pages, F.TabControl1.TabPages(0))
+            Dim pages = CType(GetType(Procedura_guidata).GetField("tabs", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(F), TabPage())
+            Return CType(Array.IndexOf(pages, F.TabControl1.TabPages(0)), Procedura_guidata.Schermata)
         End Get
     End Property
 
-    ReadOnly Property Pages As TabPage()
-        Get
-            Return CType(GetType(Procedura_guidata).GetField("tabs", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(F), TabPage())
-        End Get
-    End Property
-
-    ''' <summary>Automatic search from the connection screen, until the menu shows.</summary>
+    ''' <summary>Automatic search from the intro screen, until the menu shows.</summary>
     Sub Connect()
         F.btnAvanti.PerformClick()
         F.btnRicercaAut.PerformClick()
         Assert.True(WaitFor(Function() Screen = Procedura_guidata.Schermata.MENU_CONFIGURAZIONE), String.Join("|", Messages))
     End Sub
 
+    ''' <summary>Reads a float of the meter, high word first.</summary>
+    Function MeterFloat(register As Integer) As Single
+        Return BitConverter.ToSingle(BitConverter.GetBytes(Meter.Registers(register) << 16 Or Meter.Registers(register + 1)), 0)
+    End Function
+
     Public Sub Dispose() Implements IDisposable.Dispose
         Answer = True
         F.Close()
-        Pump(100)
-        watcher.Stop()
+        Pump(200)
+        running = False
         Meter.Stop()
         Environment.SetEnvironmentVariable("CONTROLLI_PORTS", Nothing)
         Try
