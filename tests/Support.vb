@@ -65,18 +65,30 @@ Public Class Wizard
             CType(d, frmSelezioneLinguaggio).cmbL.SelectedIndex = 0
             CType(d, frmSelezioneLinguaggio).btnOK.PerformClick()
         Else
-            ' A file dialog gets FileName typed in; the folder dialog, which opens on the working
-            ' folder, gets its first subfolder chosen.
+            ' A file dialog gets FileName typed in; in the folder dialog FileName is found and chosen.
             Dim tree = all.OfType(Of TreeView).FirstOrDefault()
             If tree Is Nothing Then
                 all.OfType(Of ComboBox).Last(Function(c) c.GetType() Is GetType(ComboBox)).Text = FileName
             Else
-                tree.SelectedNode.Expand()
-                tree.SelectedNode = tree.SelectedNode.Nodes(0)
+                tree.SelectedNode = FindFolder(tree.Nodes)
             End If
             all.OfType(Of Button).First(Function(b) b.Text <> "Cancel" AndAlso b.Text <> "Help" AndAlso b.Text <> "Make New Folder").PerformClick()
         End If
     End Sub
+
+    ''' <summary>Opens the folder tree down to FileName, as a user would.</summary>
+    Private Function FindFolder(nodes As TreeNodeCollection) As TreeNode
+        For Each n As TreeNode In nodes
+            Dim p = CStr(n.GetType().GetField("realPath", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(n))
+            If p = FileName Then Return n
+            If n.IsExpanded OrElse p = "MyComputer://" OrElse FileName.StartsWith(p.TrimEnd("/"c) & "/") Then
+                n.Expand()
+                Dim found = FindFolder(n.Nodes)
+                If found IsNot Nothing Then Return found
+            End If
+        Next
+        Return Nothing
+    End Function
 
     Private Shared Function Controls(c As Control) As List(Of Control)
         Dim l As New List(Of Control) From {c}
