@@ -5,13 +5,6 @@ Imports S = EasyS203TAD.Procedura_guidata.Schermata
 
 Public Class ConfigurationTests
 
-    ''' <summary>Offline: intro, connection, menu.</summary>
-    Private Sub Offline(w As Wizard)
-        w.F.btnAvanti.PerformClick()
-        w.F.btnOffline.PerformClick()
-        Assert.Equal(S.MENU_CONFIGURAZIONE, w.Screen)
-    End Sub
-
     ''' <summary>From the menu: new configuration, then Next through every page to "completed".</summary>
     Private Sub NewConfiguration(w As Wizard, Optional ta As Decimal = 0)
         w.F.btnNuovaCfg.PerformClick()
@@ -33,7 +26,7 @@ Public Class ConfigurationTests
     <Fact>
     Sub NewConfigurationStartsFromTheDefaultFile()
         Using w As New Wizard()
-            Offline(w)
+            w.Offline()
             w.F.btnNuovaCfg.PerformClick()
             Assert.Equal(100D, w.F.NumericUpDownTARatio.Value)
             Assert.Equal(1, w.F.cmbTipoAlimentazione.SelectedIndex)
@@ -46,7 +39,7 @@ Public Class ConfigurationTests
     Sub MissingDefaultFileIsReported()
         Using w As New Wizard()
             File.Delete(Path.Combine(Application.StartupPath, "default.s203tad"))
-            Offline(w)
+            w.Offline()
             w.F.btnNuovaCfg.PerformClick()
             Assert.Equal(R.ErrLoadFileDef, w.Messages(0))
         End Using
@@ -106,7 +99,7 @@ Public Class ConfigurationTests
     <Fact>
     Sub SavedFileScalesRatiosAndLoadsBack()
         Using w As New Wizard()
-            Offline(w)
+            w.Offline()
             NewConfiguration(w, 250)
             w.F.NumericUpDownEnergyRatio.Value = 1.23456D
             w.F.cmbTipoAlimentazione.SelectedIndex = 2

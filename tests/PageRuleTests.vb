@@ -5,8 +5,7 @@ Public Class PageRuleTests
 
     Private Function NewConfiguration() As Wizard
         Dim w As New Wizard()
-        w.F.btnAvanti.PerformClick()
-        w.F.btnOffline.PerformClick()
+        w.Offline()
         w.F.btnNuovaCfg.PerformClick()
         Return w
     End Function

@@ -128,6 +128,13 @@ Public Class Wizard
         Assert.True(WaitFor(Function() Screen = Procedura_guidata.Schermata.MENU_CONFIGURAZIONE), String.Join("|", Messages))
     End Sub
 
+    ''' <summary>Offline from the intro screen: the menu without a meter.</summary>
+    Sub Offline()
+        F.btnAvanti.PerformClick()
+        F.btnOffline.PerformClick()
+        Assert.Equal(Procedura_guidata.Schermata.MENU_CONFIGURAZIONE, Screen)
+    End Sub
+
     ''' <summary>Reads a float of the meter, high word first.</summary>
     Function MeterFloat(register As Integer) As Single
         Return BitConverter.ToSingle(BitConverter.GetBytes(Meter.Registers(register) << 16 Or Meter.Registers(register + 1)), 0)
