@@ -82,6 +82,8 @@ Partial Public Class Procedura_guidata
     ''' added one only when the control held a single page.
     ''' </summary>
     Private Sub nuovaTab()
+        ' Mono's TabControl throws when the page it removes holds the focus (a clicked button).
+        TabControl1.Focus()
         TabControl1.TabPages.RemoveAt(0)
         TabControl1.TabPages.Add(tabs(stato))
         TabControl1.TabPages(0).Text = ""

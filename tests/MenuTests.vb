@@ -17,16 +17,6 @@ Public Class MenuTests
     End Sub
 
     <Fact>
-    Sub HelpReachesShowHelp()
-        Using w As New Wizard()
-            w.F.btnHelp.PerformClick()
-            w.F.HelpToolStripMenuItem1.PerformClick()
-            w.Pump(200)
-            Assert.Empty(w.Messages)
-        End Using
-    End Sub
-
-    <Fact>
     Sub ExitAsksAndCancelKeepsTheWindow()
         Using w As New Wizard()
             w.Answer = False

@@ -124,6 +124,8 @@ Public Class Wizard
     ''' <summary>Automatic search from the intro screen, until the menu shows.</summary>
     Sub Connect()
         F.btnAvanti.PerformClick()
+        ' A mouse click moves the focus to the button; PerformClick alone does not.
+        F.btnRicercaAut.Focus()
         F.btnRicercaAut.PerformClick()
         Assert.True(WaitFor(Function() Screen = Procedura_guidata.Schermata.MENU_CONFIGURAZIONE), String.Join("|", Messages))
     End Sub
@@ -131,6 +133,7 @@ Public Class Wizard
     ''' <summary>Offline from the intro screen: the menu without a meter.</summary>
     Sub Offline()
         F.btnAvanti.PerformClick()
+        F.btnOffline.Focus()
         F.btnOffline.PerformClick()
         Assert.Equal(Procedura_guidata.Schermata.MENU_CONFIGURAZIONE, Screen)
     End Sub
