@@ -421,8 +421,8 @@ Public Class ClassSeriale
                     End If
                 Else
                     RaiseEvent Evento_MancataRisposta(DeviceAddress, _
-                                                          IndirizzoMb_FwCode + 40001, _
-                                                          Baudrate, Parita, StopBits.None)
+                                                          IndirizzoMb_MachineID + 40001, _
+                                                          Baudrate, Parita, StopBits.One)
                     RaiseEvent Evento_DispositivoNonTrovato()
 
                     Exit Sub
@@ -457,14 +457,21 @@ Public Class ClassSeriale
                     End If
                 Else
                     'MACHINE ID OK  nessuna risposta al fw code
-                    RaiseEvent Evento_MancataRisposta(DeviceAddress - 1, _
+                    RaiseEvent Evento_MancataRisposta(DeviceAddress, _
                                                           IndirizzoMb_FwCode + 40001, _
-                                                          Baudrate, Parita, StopBits.None)
+                                                          Baudrate, Parita, StopBits.One)
                     RaiseEvent Evento_DispositivoNonTrovato()
                     Exit Sub
                 End If
+            ElseIf valido Then
+                'MACHINE ID OK    nessuna verifica del FW code
+                SerialClose()
+                RaiseEvent Evento_DispositivoTrovato(reg(0))
+                Exit Sub
             End If
+            'MACHINE ID NO
             SerialClose()
+            RaiseEvent Evento_DispositivoNonTrovato()
 
         Catch ex As Exception
             RaiseEvent Evento_ErroreAperturaCom()
@@ -517,10 +524,10 @@ Public Class ClassSeriale
                     If Tentativo < NumeroTotaleTentativi Then
                         Tentativo += 1
                         RaiseEvent Evento_NuovoTentativo(Progress)
-                        TmrRicercaDevice.Start()
-
-                        Exit Sub
                     End If
+                    TmrRicercaDevice.Start()
+
+                    Exit Sub
                 Else
                     Log("ClassSeriale: Nessun dispositivo trovato")
                     RaiseEvent Evento_DispositivoNonTrovato()
@@ -576,8 +583,8 @@ Public Class ClassSeriale
                         ' AddRange only accepts Byte addresses.
                         DeviceAddress += 1
                         RaiseEvent Evento_MancataRisposta(CByte(DeviceAddress - 1), _
-                                                              IndirizzoMb_FwCode + 40001, _
-                                                              Baudrate, Parita, StopBits.None)
+                                                              IndirizzoMb_MachineID + 40001, _
+                                                              Baudrate, Parita, StopBits.One)
                         TmrRicercaDevice.Start()
                         Exit Sub
                     End If
@@ -611,6 +618,11 @@ Public Class ClassSeriale
                         DeviceAddress += 1
                         TmrRicercaDevice.Start()
                     End If
+                ElseIf valido Then
+                    'MACHINE ID OK    nessuna verifica del FW code
+                    SerialClose()
+                    RaiseEvent Evento_DispositivoTrovato(reg(0))
+                    Exit Sub
                 End If
                 SerialClose()
 
@@ -624,10 +636,9 @@ Public Class ClassSeriale
     End Sub
 
     Public Sub AddRanges(ByVal rangelist As List(Of RicercaAutomatica_Ranges))
-        ' The caller's list is emptied and then held as Ranges. Later AddRange calls therefore add
-        ' to that same list.
-        rangelist.Clear()
-        Ranges = rangelist
+        ' The held ranges are replaced by those of the caller's list, which is left as it was.
+        Ranges.Clear()
+        Ranges.AddRange(rangelist)
         Dim i As Integer
 
         If Ranges.Count > 0 Then

@@ -163,7 +163,7 @@ Partial Public Class Procedura_guidata
 
             setFloat(tmpArray, 2, NumericUpDownEnergyRatio.Value)
             ' Registers 34-35 take the two words above and 36-37 take the energy ratio float.
-            mRtu.Write_Multiple_Register(34, 4, tmpArray)
+            readData = mRtu.Write_Multiple_Register(34, 4, tmpArray)
             If readData.Length = 0 Then
                 sendModbusError(Nothing, sh)
                 Return False
@@ -172,7 +172,7 @@ Partial Public Class Procedura_guidata
             ' The reactive energy ratio float goes to registers 47-48.
             setFloat(tmpArray, 0, NumericUpDownEnergyReactiveRatio.Value)
 
-            mRtu.Write_Multiple_Register(47, 2, tmpArray)
+            readData = mRtu.Write_Multiple_Register(47, 2, tmpArray)
             If readData.Length = 0 Then
                 sendModbusError(Nothing, sh)
                 Return False
@@ -203,13 +203,13 @@ Partial Public Class Procedura_guidata
                 tmpArray(1) = (h64 And &HFFFF)
                 tmpArray(0) = (h64 And &HFFFF0000) / 65536
 
-                mRtu.Write_Multiple_Register(38, 2, tmpArray)
+                readData = mRtu.Write_Multiple_Register(38, 2, tmpArray)
                 If readData.Length = 0 Then
                     sendModbusError(Nothing, sh)
                     Return False
                 End If
 
-                mRtu.Write_Single_Register(130, 47818)
+                readData = mRtu.Write_Single_Register(130, 47818)
                 If readData.Length = 0 Then
                     sendModbusError(Nothing, sh)
                     Return False
@@ -226,13 +226,13 @@ Partial Public Class Procedura_guidata
                 tmpArray(1) = (h64 And &HFFFF)
                 tmpArray(0) = (h64 And &HFFFF0000) / 65536
 
-                mRtu.Write_Multiple_Register(38, 2, tmpArray)
+                readData = mRtu.Write_Multiple_Register(38, 2, tmpArray)
                 If readData.Length = 0 Then
                     sendModbusError(Nothing, sh)
                     Return False
                 End If
 
-                mRtu.Write_Single_Register(130, 47821)
+                readData = mRtu.Write_Single_Register(130, 47821)
                 If readData.Length = 0 Then
                     sendModbusError(Nothing, sh)
                     Return False
@@ -247,13 +247,13 @@ Partial Public Class Procedura_guidata
                 tmpArray(1) = (h64 And &HFFFF)
                 tmpArray(0) = (h64 And &HFFFF0000) / 65536
 
-                mRtu.Write_Multiple_Register(38, 2, tmpArray)
+                readData = mRtu.Write_Multiple_Register(38, 2, tmpArray)
                 If readData.Length = 0 Then
                     sendModbusError(Nothing, sh)
                     Return False
                 End If
 
-                mRtu.Write_Single_Register(130, 47819)
+                readData = mRtu.Write_Single_Register(130, 47819)
                 If readData.Length = 0 Then
                     sendModbusError(Nothing, sh)
                     Return False
@@ -268,13 +268,13 @@ Partial Public Class Procedura_guidata
                 tmpArray(1) = (h64 And &HFFFF)
                 tmpArray(0) = (h64 And &HFFFF0000) / 65536
 
-                mRtu.Write_Multiple_Register(38, 2, tmpArray)
+                readData = mRtu.Write_Multiple_Register(38, 2, tmpArray)
                 If readData.Length = 0 Then
                     sendModbusError(Nothing, sh)
                     Return False
                 End If
 
-                mRtu.Write_Single_Register(130, 47822)
+                readData = mRtu.Write_Single_Register(130, 47822)
                 If readData.Length = 0 Then
                     sendModbusError(Nothing, sh)
                     Return False
@@ -289,13 +289,13 @@ Partial Public Class Procedura_guidata
                 tmpArray(1) = (h64 And &HFFFF)
                 tmpArray(0) = (h64 And &HFFFF0000) / 65536
 
-                mRtu.Write_Multiple_Register(38, 2, tmpArray)
+                readData = mRtu.Write_Multiple_Register(38, 2, tmpArray)
                 If readData.Length = 0 Then
                     sendModbusError(Nothing, sh)
                     Return False
                 End If
 
-                mRtu.Write_Single_Register(130, 47820)
+                readData = mRtu.Write_Single_Register(130, 47820)
                 If readData.Length = 0 Then
                     sendModbusError(Nothing, sh)
                     Return False
@@ -310,13 +310,13 @@ Partial Public Class Procedura_guidata
                 tmpArray(1) = (h64 And &HFFFF)
                 tmpArray(0) = (h64 And &HFFFF0000) / 65536
 
-                mRtu.Write_Multiple_Register(38, 2, tmpArray)
+                readData = mRtu.Write_Multiple_Register(38, 2, tmpArray)
                 If readData.Length = 0 Then
                     sendModbusError(Nothing, sh)
                     Return False
                 End If
 
-                mRtu.Write_Single_Register(130, 47823)
+                readData = mRtu.Write_Single_Register(130, 47823)
                 If readData.Length = 0 Then
                     sendModbusError(Nothing, sh)
                     Return False
@@ -330,14 +330,14 @@ Partial Public Class Procedura_guidata
                 tmpArray(1) = (h64 And &HFFFF)
                 tmpArray(0) = (h64 And &HFFFF0000) / 65536
 
-                mRtu.Write_Multiple_Register(38, 2, tmpArray)
+                readData = mRtu.Write_Multiple_Register(38, 2, tmpArray)
                 If readData.Length = 0 Then
                     sendModbusError(Nothing, sh)
                     Return False
                 End If
 
                 pBar1.Value = 70
-                mRtu.Write_Single_Register(130, 47834)
+                readData = mRtu.Write_Single_Register(130, 47834)
                 If readData.Length = 0 Then
                     sendModbusError(Nothing, sh)
                     Return False
@@ -349,14 +349,14 @@ Partial Public Class Procedura_guidata
                 tmpArray(1) = (h64 And &HFFFF)
                 tmpArray(0) = (h64 And &HFFFF0000) / 65536
 
-                mRtu.Write_Multiple_Register(38, 2, tmpArray)
+                readData = mRtu.Write_Multiple_Register(38, 2, tmpArray)
                 If readData.Length = 0 Then
                     sendModbusError(Nothing, sh)
                     Return False
                 End If
 
                 pBar1.Value = 75
-                mRtu.Write_Single_Register(130, 47837)
+                readData = mRtu.Write_Single_Register(130, 47837)
                 If readData.Length = 0 Then
                     sendModbusError(Nothing, sh)
                     Return False
@@ -368,14 +368,14 @@ Partial Public Class Procedura_guidata
                 tmpArray(1) = (h64 And &HFFFF)
                 tmpArray(0) = (h64 And &HFFFF0000) / 65536
 
-                mRtu.Write_Multiple_Register(38, 2, tmpArray)
+                readData = mRtu.Write_Multiple_Register(38, 2, tmpArray)
                 If readData.Length = 0 Then
                     sendModbusError(Nothing, sh)
                     Return False
                 End If
 
                 pBar1.Value = 80
-                mRtu.Write_Single_Register(130, 47835)
+                readData = mRtu.Write_Single_Register(130, 47835)
                 If readData.Length = 0 Then
                     sendModbusError(Nothing, sh)
                     Return False
@@ -387,14 +387,14 @@ Partial Public Class Procedura_guidata
                 tmpArray(1) = (h64 And &HFFFF)
                 tmpArray(0) = (h64 And &HFFFF0000) / 65536
 
-                mRtu.Write_Multiple_Register(38, 2, tmpArray)
+                readData = mRtu.Write_Multiple_Register(38, 2, tmpArray)
                 If readData.Length = 0 Then
                     sendModbusError(Nothing, sh)
                     Return False
                 End If
 
                 pBar1.Value = 85
-                mRtu.Write_Single_Register(130, 47838)
+                readData = mRtu.Write_Single_Register(130, 47838)
                 If readData.Length = 0 Then
                     sendModbusError(Nothing, sh)
                     Return False
@@ -406,14 +406,14 @@ Partial Public Class Procedura_guidata
                 tmpArray(1) = (h64 And &HFFFF)
                 tmpArray(0) = (h64 And &HFFFF0000) / 65536
 
-                mRtu.Write_Multiple_Register(38, 2, tmpArray)
+                readData = mRtu.Write_Multiple_Register(38, 2, tmpArray)
                 If readData.Length = 0 Then
                     sendModbusError(Nothing, sh)
                     Return False
                 End If
 
                 pBar1.Value = 90
-                mRtu.Write_Single_Register(130, 47836)
+                readData = mRtu.Write_Single_Register(130, 47836)
                 If readData.Length = 0 Then
                     sendModbusError(Nothing, sh)
                     Return False
@@ -425,14 +425,14 @@ Partial Public Class Procedura_guidata
                 tmpArray(1) = (h64 And &HFFFF)
                 tmpArray(0) = (h64 And &HFFFF0000) / 65536
 
-                mRtu.Write_Multiple_Register(38, 2, tmpArray)
+                readData = mRtu.Write_Multiple_Register(38, 2, tmpArray)
                 If readData.Length = 0 Then
                     sendModbusError(Nothing, sh)
                     Return False
                 End If
 
                 pBar1.Value = 95
-                mRtu.Write_Single_Register(130, 47839)
+                readData = mRtu.Write_Single_Register(130, 47839)
                 If readData.Length = 0 Then
                     sendModbusError(Nothing, sh)
                     Return False
@@ -451,7 +451,7 @@ Partial Public Class Procedura_guidata
                 tmpArray(0) = tmpArray(0) Or CFG_FLG_ENERGYPROTECT
             End If
 
-            mRtu.Write_Multiple_Register(49, 1, tmpArray)
+            readData = mRtu.Write_Multiple_Register(49, 1, tmpArray)
             If readData.Length = 0 Then
                 sendModbusError(Nothing, sh)
                 Return False
@@ -469,7 +469,7 @@ Partial Public Class Procedura_guidata
             setFloat(tmpArray, 8, NumericUpDownTaraturaTensioneB.Value)
             setFloat(tmpArray, 10, NumericUpDownTaraturaTensioneC.Value)
 
-            mRtu.Write_Multiple_Register(523, 12, tmpArray)
+            readData = mRtu.Write_Multiple_Register(523, 12, tmpArray)
             If readData.Length = 0 Then
                 sendModbusError(Nothing, sh)
                 Return False
@@ -481,7 +481,7 @@ Partial Public Class Procedura_guidata
             tmpArray(0) = Me.ComboBoxModalitaVisualizzazione.SelectedIndex
             tmpArray(1) = Me.ComboBoxLingua.SelectedIndex
             tmpArray(2) = Me.comboBoxPasswordEnable.SelectedIndex
-            mRtu.Write_Multiple_Register(221, 3, tmpArray)
+            readData = mRtu.Write_Multiple_Register(221, 3, tmpArray)
             If readData.Length = 0 Then
                 sendModbusError(Nothing, sh)
                 Return False
@@ -491,7 +491,7 @@ Partial Public Class Procedura_guidata
             ' The digital output phase index goes to register 42, and the output logic index below
             ' goes to 46.
             tmpArray(0) = ComboBoxFaseInDigOut.SelectedIndex
-            mRtu.Write_Multiple_Register(42, 1, tmpArray)
+            readData = mRtu.Write_Multiple_Register(42, 1, tmpArray)
 
             If readData.Length = 0 Then
                 sendModbusError(Nothing, sh)
@@ -499,7 +499,7 @@ Partial Public Class Procedura_guidata
             End If
 
             tmpArray(0) = ComboBoxLogicaOutput.SelectedIndex
-            mRtu.Write_Multiple_Register(46, 1, tmpArray)
+            readData = mRtu.Write_Multiple_Register(46, 1, tmpArray)
             If readData.Length = 0 Then
                 sendModbusError(Nothing, sh)
                 Return False
@@ -513,7 +513,7 @@ Partial Public Class Procedura_guidata
             If ComboBoxRogosky.SelectedIndex > 0 Then
                 tmpArray(0) = Me.ComboBoxFondoscalaRogowski.SelectedIndex + 1
             End If
-            mRtu.Write_Multiple_Register(43, 1, tmpArray)
+            readData = mRtu.Write_Multiple_Register(43, 1, tmpArray)
             If readData.Length = 0 Then
                 sendModbusError(Nothing, sh)
                 Return False

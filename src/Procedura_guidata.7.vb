@@ -100,7 +100,7 @@ Partial Public Class Procedura_guidata
             Dim oldF5 As Single = getFloat(buffer, 2)
 
             ' In secondary mode, 0–20 maps to index 2, 4–20 to index 3, and any other pair to
-            ' index 5. Otherwise, 0–10 maps to index 0, 4–20 to index 1, and any other pair to
+            ' index 5. Otherwise, 0–10 maps to index 0, 0–5 to index 1, and any other pair to
             ' index 4.
             If current_mode_secondary Then
                 If oldF4 = 0.0 And oldF5 = 20.0 Then
@@ -121,7 +121,7 @@ Partial Public Class Procedura_guidata
                     ComboBoxTipoUscita.SelectedIndex = 0
                     UpdateLimite(numMinOutput, 0.0, 10.0)
                     UpdateLimite(numMaxOutput, 0.0, 10.0)
-                ElseIf oldF4 = 4.0 And oldF5 = 20.0 Then
+                ElseIf oldF4 = 0.0 And oldF5 = 5.0 Then
                     ComboBoxTipoUscita.SelectedIndex = 1
                     UpdateLimite(numMinOutput, 0.0, 5.0)
                     UpdateLimite(numMaxOutput, 0.0, 5.0)
@@ -222,9 +222,9 @@ Partial Public Class Procedura_guidata
             ' The high byte of buffer(9) holds the address and its low two bits the parity index.
             ' The high byte of buffer(10) holds the baud index and its low byte the response
             ' delay. Example: 0x0214 And 255 = 20.
-            NumericUpDownModbusNewAddr.Value = buffer(9) / 256
+            NumericUpDownModbusNewAddr.Value = buffer(9) \ 256
             ComboBoxNewParity.SelectedIndex = buffer(9) And 3
-            ComboBoxNewBaud.SelectedIndex = CInt(buffer(10) / 256)
+            ComboBoxNewBaud.SelectedIndex = CInt(buffer(10) \ 256)
             NumericUpDownModbusDelayResponse.Value = buffer(10) And 255
 
 
@@ -270,10 +270,9 @@ Partial Public Class Procedura_guidata
             Dim bound As Integer = 0
             bound = 9999999
             Try
-                ' The high register comes first. Example: high 2 and low 100 give 2*65535+100 =
-                ' 131170. The product is an Integer, so a high word above 32768 can raise
-                ' OverflowException, which the Catch handles.
-                con = buffer(0) * 65535 + buffer(1)
+                ' The high register comes first. Example: high 2 and low 100 give 2*65536+100 =
+                ' 131172. The 65536L keeps the product in Long.
+                con = buffer(0) * 65536L + buffer(1)
             Catch ex As Exception
                 NumericUpDownInitContatore_Pos_Tot_A.Value = bound
             End Try
@@ -285,7 +284,7 @@ Partial Public Class Procedura_guidata
             End If
 
             Try
-                con = buffer(2) * 65535 + buffer(3)
+                con = buffer(2) * 65536L + buffer(3)
             Catch ex As Exception
                 NumericUpDownInitContatore_Pos_Tot_B.Value = bound
             End Try
@@ -297,7 +296,7 @@ Partial Public Class Procedura_guidata
             End If
 
             Try
-                con = buffer(4) * 65535 + buffer(5)
+                con = buffer(4) * 65536L + buffer(5)
             Catch ex As Exception
                 NumericUpDownInitContatore_Pos_Tot_C.Value = bound
             End Try
@@ -321,22 +320,22 @@ Partial Public Class Procedura_guidata
             'Inizializzazione contatore energia -
 
             Try
-                ' The negative active counters have no If clamp. Any exception from the product or
-                ' the assignment shows bound instead.
-                NumericUpDownInitContatore_Neg_A.Value = buffer(0) * 65535 + buffer(1)
+                ' The negative active counters have no If clamp. Any exception from the assignment
+                ' shows bound instead.
+                NumericUpDownInitContatore_Neg_A.Value = buffer(0) * 65536L + buffer(1)
 
             Catch ex As Exception
                 NumericUpDownInitContatore_Neg_A.Value = bound
             End Try
 
             Try
-                NumericUpDownInitContatore_Neg_B.Value = buffer(2) * 65535 + buffer(3)
+                NumericUpDownInitContatore_Neg_B.Value = buffer(2) * 65536L + buffer(3)
             Catch ex As Exception
                 NumericUpDownInitContatore_Neg_B.Value = bound
             End Try
 
             Try
-                NumericUpDownInitContatore_Neg_C.Value = buffer(4) * 65535 + buffer(5)
+                NumericUpDownInitContatore_Neg_C.Value = buffer(4) * 65536L + buffer(5)
             Catch ex As Exception
                 NumericUpDownInitContatore_Neg_C.Value = bound
             End Try
@@ -354,7 +353,7 @@ Partial Public Class Procedura_guidata
             End If
 
             Try
-                con = buffer(0) * 65535 + buffer(1)
+                con = buffer(0) * 65536L + buffer(1)
             Catch ex As Exception
                 NumericUpDownInitContatore_Pos_Tot_A_REACT.Value = bound
             End Try
@@ -366,7 +365,7 @@ Partial Public Class Procedura_guidata
             End If
 
             Try
-                con = buffer(2) * 65535 + buffer(3)
+                con = buffer(2) * 65536L + buffer(3)
             Catch ex As Exception
                 NumericUpDownInitContatore_Pos_Tot_B_REACT.Value = bound
             End Try
@@ -378,7 +377,7 @@ Partial Public Class Procedura_guidata
             End If
 
             Try
-                con = buffer(4) * 65535 + buffer(5)
+                con = buffer(4) * 65536L + buffer(5)
             Catch ex As Exception
                 NumericUpDownInitContatore_Pos_Tot_C_REACT.Value = bound
             End Try
@@ -447,7 +446,7 @@ Partial Public Class Procedura_guidata
 
 
             Try
-                con = buffer(0) * 65535 + buffer(1)
+                con = buffer(0) * 65536L + buffer(1)
             Catch ex As Exception
                 NumericUpDownInitContatore_Neg_A_REACT.Value = bound
             End Try
@@ -459,7 +458,7 @@ Partial Public Class Procedura_guidata
             End If
 
             Try
-                con = buffer(2) * 65535 + buffer(3)
+                con = buffer(2) * 65536L + buffer(3)
             Catch ex As Exception
                 NumericUpDownInitContatore_Neg_B_REACT.Value = bound
             End Try
@@ -471,7 +470,7 @@ Partial Public Class Procedura_guidata
             End If
 
             Try
-                con = buffer(4) * 65535 + buffer(5)
+                con = buffer(4) * 65536L + buffer(5)
             Catch ex As Exception
                 NumericUpDownInitContatore_Neg_C_REACT.Value = bound
             End Try
@@ -499,7 +498,7 @@ Partial Public Class Procedura_guidata
             ' The pulse count spans two registers with the high word first. A nonzero count
             ' selects StatiAttivi and zero selects StatoBistabile. Both ratios are written in
             ' either case.
-            conUscita = 65535 * buffer(0) + buffer(1)
+            conUscita = 65536L * buffer(0) + buffer(1)
 
             oldF17 = getFloat(buffer, 2)
 

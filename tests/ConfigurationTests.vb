@@ -68,6 +68,15 @@ Public Class ConfigurationTests
             w.F.btnSendStrum.PerformClick()
             Assert.Equal(R.SendOk, w.Messages.Last())
             Assert.Equal(50.0F, w.MeterFloat(17))
+
+            ' A voltage output of 0-5 V reads back as that type.
+            w.Meter.Registers(920) = 0
+            w.Meter.Registers(30) = 0
+            w.Meter.Registers(32) = &H40A0
+            w.F.btnIndietro.PerformClick()
+            w.F.btnLoadStrum.PerformClick()
+            Assert.Equal(1, w.F.ComboBoxTipoUscita.SelectedIndex)
+            Assert.Equal(5D, w.F.numMaxOutput.Value)
         End Using
     End Sub
 
@@ -79,6 +88,17 @@ Public Class ConfigurationTests
             w.Meter.Silent = True
             w.F.btnSendStrum.PerformClick()
             Assert.Equal(R.SendErr, w.Messages.Last())
+
+            ' A meter that does not answer one write in the middle of the send.
+            w.Meter.Silent = False
+            w.Meter.Registers(47) = 0
+            w.Messages.Clear()
+            Using line As New LossyLine(w.Meter.Port, 34)
+                Environment.SetEnvironmentVariable("CONTROLLI_PORTS", "COM1=127.0.0.1:" & line.Port)
+                w.F.btnSendStrum.PerformClick()
+            End Using
+            Assert.Equal({R.SendErr}, w.Messages)
+            Assert.Equal(0, w.Meter.Registers(47))
         End Using
     End Sub
 

@@ -48,6 +48,15 @@ Public Class ConnectionTests
             w.F.btnAvanti.PerformClick()
             Assert.True(w.WaitFor(Function() w.Messages.Contains(R.NonTrovatoZ)))
             Assert.Equal(S.CONNESSIONE, w.Screen)
+            ' A device at that address with another machine ID is not the meter.
+            w.Meter.Registers(0) = 1
+            w.Messages.Clear()
+            w.F.btnRicercaMan.PerformClick()
+            w.F.numModbusAddr.Value = 1
+            w.F.btnAvanti.PerformClick()
+            Assert.True(w.WaitFor(Function() w.Messages.Contains(R.NonTrovatoZ)))
+            Assert.Equal(S.CONNESSIONE, w.Screen)
+            w.Meter.Registers(0) = 20224
             w.F.btnRicercaMan.PerformClick()
             w.F.numModbusAddr.Value = 1
             w.F.btnAvanti.PerformClick()

@@ -1,4 +1,6 @@
 Imports System.IO
+Imports System.Net
+Imports System.Net.Sockets
 Imports System.Threading
 Imports EasyS203TAD
 
@@ -99,7 +101,7 @@ Public Class Wizard
     End Function
 
     ''' <summary>Pumps the message loop until cond holds; False when time runs out.</summary>
-    Function WaitFor(cond As Func(Of Boolean), Optional ms As Integer = 20000) As Boolean
+    Shared Function WaitFor(cond As Func(Of Boolean), Optional ms As Integer = 20000) As Boolean
         Dim sw = Diagnostics.Stopwatch.StartNew()
         Do
             Application.DoEvents()
@@ -154,5 +156,60 @@ Public Class Wizard
             Directory.Delete(Folder, True)
         Catch
         End Try
+    End Sub
+End Class
+
+''' <summary>
+''' A line between the wizard and the meter that loses the requests writing one register, so the
+''' meter never answers them. Each read is taken as one frame: the wizard sends one and waits.
+''' </summary>
+Public Class LossyLine
+    Implements IDisposable
+
+    Private ReadOnly listener As New TcpListener(IPAddress.Loopback, 0)
+
+    Sub New(meterPort As Integer, lost As Integer)
+        listener.Start()
+        Dim accept As New Thread(
+            Sub()
+                Try
+                    Do
+                        Dim wizard = listener.AcceptTcpClient().GetStream()
+                        Dim meter = New TcpClient("127.0.0.1", meterPort).GetStream()
+                        Carry(meter, wizard, -1)
+                        Carry(wizard, meter, lost)
+                    Loop
+                Catch
+                End Try
+            End Sub) With {.IsBackground = True}
+        accept.Start()
+    End Sub
+
+    ReadOnly Property Port As Integer
+        Get
+            Return CType(listener.LocalEndpoint, IPEndPoint).Port
+        End Get
+    End Property
+
+    Private Shared Sub Carry(from As NetworkStream, [to] As NetworkStream, lost As Integer)
+        Dim t As New Thread(
+            Sub()
+                Dim b(255) As Byte
+                Try
+                    Do
+                        Dim n = from.Read(b, 0, b.Length)
+                        If n = 0 Then Exit Do
+                        If (b(1) <> 6 AndAlso b(1) <> 16) OrElse b(2) * 256 + b(3) <> lost Then [to].Write(b, 0, n)
+                    Loop
+                Catch
+                End Try
+                from.Close()
+                [to].Close()
+            End Sub) With {.IsBackground = True}
+        t.Start()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        listener.Stop()
     End Sub
 End Class
