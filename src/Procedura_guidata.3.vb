@@ -1,5 +1,0 @@
-Partial Public Class Procedura_guidata
-
-    Inherits System.Windows.Forms.Form
-
-End Class
