@@ -185,13 +185,11 @@ Public Class ClassSeriale
         End Get
     End Property
 
-    Dim ciccio As Boolean
     Public Property DeviceAddress() As Integer
         Get
             Return AddrDevice
         End Get
         Set(ByVal value As Integer)
-            If value <> 1 Then ciccio = Not ciccio
             AddrDevice = value
         End Set
     End Property

@@ -130,8 +130,7 @@ Partial Public Class Procedura_guidata
     ''' </summary>
     Private Sub decodeCmb(ByRef c As ComboBox, ByVal s As String, Optional ByVal def As Integer = 0)
         Try
-            Dim d As String = s.Substring(s.IndexOf(",") + 1)
-            c.SelectedIndex = CInt(d)
+            c.SelectedIndex = CInt(s.Substring(s.IndexOf(",") + 1))
 
         Catch ex As Exception
             c.SelectedIndex = def

@@ -46,11 +46,11 @@ Partial Public Class Procedura_guidata
     End Sub
 #End Region
 
-    Private Sub LinguaToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LinguaToolStripMenuItem.Click
+    Private Sub LinguaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LinguaToolStripMenuItem.Click
         cambiaLingua(True)
     End Sub
 
-    Private Sub ControllaAggiornamentoToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ControllaAggiornamentoToolStripMenuItem.Click
+    Private Sub ControllaAggiornamentoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ControllaAggiornamentoToolStripMenuItem.Click
         checkVersione()
     End Sub
     Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
@@ -134,9 +134,7 @@ Partial Public Class Procedura_guidata
 
 #Region "convert"
     Private Function toValueStr(ByRef v As Decimal) As String
-        Dim res As String
-        res = v.ToString
-        Return res
+        Return v.ToString
     End Function
     ''' <summary>
     ''' Both comma and dot become the UI culture's decimal separator, so "1,5" and "1.5" read the
@@ -188,9 +186,7 @@ Partial Public Class Procedura_guidata
     ''' The high word is at ind, so words 1 and 2 give 65538. The 65536L keeps the product in Long.
     ''' </summary>
     Private Function getUnsignedLong(ByRef reply() As Int32, ByVal ind As Integer) As ULong
-        Dim res As ULong
-        res = reply(ind) * 65536L + reply(ind + 1)
-        Return res
+        Return reply(ind) * 65536L + reply(ind + 1)
     End Function
     ''' <summary>
     ''' This sign-extends a 16-bit register: 65535 becomes -1 and 32768 becomes -32768.
@@ -425,7 +421,6 @@ Partial Public Class Procedura_guidata
         decodeCmb(ComboBoxRitrasmissione, clsINI.INI_LEGGI(f, sezMain, KeyGrandezzaRitrasmessa, ""), 0)
         decodeCmb(ComboBoxTipoUscita, clsINI.INI_LEGGI(f, sezMain, KeyTipoUscita, ""), 0)
         AggiornaStringheRiassuntive()
-        Dim str As String
         decodeCmb(cmbTipoAlimentazione, clsINI.INI_LEGGI(f, sezMain, KeyTipoAlimentazione, ""), 0)
         ' With supply type index 2, the retransmitted phase is forced to index 0 and the file
         ' value is ignored.
@@ -435,8 +430,7 @@ Partial Public Class Procedura_guidata
 
         Else
             ComboBoxFaseRitrasmessa.Enabled = True
-            str = clsINI.INI_LEGGI(f, sezMain, KeyFaseRitrasmessa, "")
-            decodeCmb(ComboBoxFaseRitrasmessa, str, 0)
+            decodeCmb(ComboBoxFaseRitrasmessa, clsINI.INI_LEGGI(f, sezMain, KeyFaseRitrasmessa, ""), 0)
         End If
         decodeCmb(cmbFrequenzaRete, clsINI.INI_LEGGI(f, sezMain, KeyLineaFrequenza, ""), 0)
         ' The energy ratio is stored times 100000, so "150000" loads as 1.5.

@@ -441,7 +441,6 @@ Partial Public Class Procedura_guidata
 
         If (azzeraEnergia = True) Then
             azzeraEnergia = False
-            Dim giu() As Byte = {}
 
             ' New Integer(2) creates three zeroed elements (indices 0 to 2). The write below sends
             ' a count of 2, starting at register 38. The reply replaces retVal.

@@ -27,7 +27,7 @@ Partial Public Class Procedura_guidata
             mRtu.Address = Comm.DeviceAddress
 
             Dim buffer() As Integer = New Integer() {}
-            Dim oldF1, oldF2 As Single
+            Dim oldTARatio As Single
 
             pBar2.Value = 10
 
@@ -61,10 +61,10 @@ Partial Public Class Procedura_guidata
                 Return False
             End If
 
-            ' Kept in oldF2 and written back to the control after the port and wiring selections
+            ' Kept in oldTARatio and written back to the control after the port and wiring selections
             ' further down.
             NumericUpDownTARatio.Value = getFloat(buffer, 0)
-            oldF2 = NumericUpDownTARatio.Value
+            oldTARatio = NumericUpDownTARatio.Value
             buffer = New Integer(2) {}
             buffer = mRtu.Read_Holding_Registers(&H28, &H2)
 
@@ -84,7 +84,6 @@ Partial Public Class Procedura_guidata
             End If
 
             NumericUpDownTVRatio.Value = getFloat(buffer, 0)
-            Dim oldF3 As Single = NumericUpDownTVRatio.Value
             buffer = New Integer(4) {}
             ' Output minimum and maximum, stored as two floats of two registers each.
             buffer = mRtu.Read_Holding_Registers(&H1E, &H4)
@@ -96,18 +95,18 @@ Partial Public Class Procedura_guidata
                 Return False
             End If
 
-            Dim oldF4 As Single = getFloat(buffer, 0)
-            Dim oldF5 As Single = getFloat(buffer, 2)
+            Dim outputMin As Single = getFloat(buffer, 0)
+            Dim outputMax As Single = getFloat(buffer, 2)
 
             ' In secondary mode, 0–20 maps to index 2, 4–20 to index 3, and any other pair to
             ' index 5. Otherwise, 0–10 maps to index 0, 0–5 to index 1, and any other pair to
             ' index 4.
             If current_mode_secondary Then
-                If oldF4 = 0.0 And oldF5 = 20.0 Then
+                If outputMin = 0.0 And outputMax = 20.0 Then
                     ComboBoxTipoUscita.SelectedIndex = 2
                     UpdateLimite(numMinOutput, 0.0, 20.0)
                     UpdateLimite(numMaxOutput, 0.0, 20.0)
-                ElseIf oldF4 = 4.0 And oldF5 = 20.0 Then
+                ElseIf outputMin = 4.0 And outputMax = 20.0 Then
                     ComboBoxTipoUscita.SelectedIndex = 3
                     UpdateLimite(numMinOutput, 4.0, 20.0)
                     UpdateLimite(numMaxOutput, 4.0, 20.0)
@@ -117,11 +116,11 @@ Partial Public Class Procedura_guidata
                     UpdateLimite(numMaxOutput, 0.0, 20.0)
                 End If
             Else
-                If oldF4 = 0.0 And oldF5 = 10.0 Then
+                If outputMin = 0.0 And outputMax = 10.0 Then
                     ComboBoxTipoUscita.SelectedIndex = 0
                     UpdateLimite(numMinOutput, 0.0, 10.0)
                     UpdateLimite(numMaxOutput, 0.0, 10.0)
-                ElseIf oldF4 = 0.0 And oldF5 = 5.0 Then
+                ElseIf outputMin = 0.0 And outputMax = 5.0 Then
                     ComboBoxTipoUscita.SelectedIndex = 1
                     UpdateLimite(numMinOutput, 0.0, 5.0)
                     UpdateLimite(numMaxOutput, 0.0, 5.0)
@@ -150,8 +149,8 @@ Partial Public Class Procedura_guidata
 
             ' Assigned only after UpdateLimite, so the value meets the range that matches the
             ' chosen output type.
-            numMinOutput.Value = CDec(oldF4)
-            numMaxOutput.Value = CDec(oldF5)
+            numMinOutput.Value = CDec(outputMin)
+            numMaxOutput.Value = CDec(outputMax)
 
             ' ComboBoxRogosky still holds its earlier selection at this point, because the device
             ' value for it is loaded further down.
@@ -211,7 +210,7 @@ Partial Public Class Procedura_guidata
             ' frequency. buffer(9) and buffer(10) are packed, and buffer(13) is the stop bits.
             buffer = mRtu.Read_Holding_Registers(&HF, &HE)
 
-            If buffer.Length = 0 And visualizza_messaggio = True And buffer.Length = 0 Then
+            If buffer.Length = 0 And visualizza_messaggio = True Then
                 rcvModbusError(Nothing)
                 Return False
             ElseIf (visualizza_messaggio = False) And buffer.Length = 0 Then
@@ -224,13 +223,13 @@ Partial Public Class Procedura_guidata
             ' delay. Example: 0x0214 And 255 = 20.
             NumericUpDownModbusNewAddr.Value = buffer(9) \ 256
             ComboBoxNewParity.SelectedIndex = buffer(9) And 3
-            ComboBoxNewBaud.SelectedIndex = CInt(buffer(10) \ 256)
+            ComboBoxNewBaud.SelectedIndex = buffer(10) \ 256
             NumericUpDownModbusDelayResponse.Value = buffer(10) And 255
 
 
             ComboBoxStopBits.SelectedIndex = buffer(13)
             ComboBoxPresenzaTA.SelectedIndex = buffer(0)
-            NumericUpDownTARatio.Value = CDec(oldF2)
+            NumericUpDownTARatio.Value = CDec(oldTARatio)
 
             ComboBoxFrequenzaRete.SelectedIndex = buffer(8)
             ComboBoxFaseRitrasmessa.SelectedIndex = buffer(1)
@@ -238,8 +237,8 @@ Partial Public Class Procedura_guidata
 
             ' Kept as Decimal and applied to numMinInput/numMaxInput only after the Rogowski
             ' selection below.
-            Dim oldF8 As Decimal = CDec(getFloat(buffer, 4))
-            Dim oldF9 As Decimal = CDec(getFloat(buffer, 6))
+            Dim inputMin As Decimal = CDec(getFloat(buffer, 4))
+            Dim inputMax As Decimal = CDec(getFloat(buffer, 6))
 
             buffer = New Integer(4) {}
             buffer = mRtu.Read_Holding_Registers(&H1E, &H4)
@@ -267,8 +266,7 @@ Partial Public Class Procedura_guidata
             Dim con As ULong = 0
             ' Counters are shown with at most seven digits. Any combined value at or above
             ' 9,999,999 is shown as 9,999,999.
-            Dim bound As Integer = 0
-            bound = 9999999
+            Dim bound As Integer = 9999999
             Try
                 ' The high register comes first. Example: high 2 and low 100 give 2*65536+100 =
                 ' 131172. The 65536L keeps the product in Long.
@@ -493,24 +491,24 @@ Partial Public Class Procedura_guidata
             End If
 
             Dim conUscita As Long = 0
-            Dim oldF17 As Single = 0.0
+            Dim energyRatio As Single = 0.0
 
             ' The pulse count spans two registers with the high word first. A nonzero count
             ' selects StatiAttivi and zero selects StatoBistabile. Both ratios are written in
             ' either case.
             conUscita = 65536L * buffer(0) + buffer(1)
 
-            oldF17 = getFloat(buffer, 2)
+            energyRatio = getFloat(buffer, 2)
 
             If conUscita <> 0 Then
                 ComboBoxEnableOutput.SelectedIndex = AbilitaOutputEnergia.StatiAttivi  'abilita uscita contatore energia = STATI ATTIVI
                 NumericUpDownDigitalOutputEnergyRatio.Value = conUscita
-                NumericUpDownEnergyRatio.Value = oldF17
+                NumericUpDownEnergyRatio.Value = energyRatio
             Else
 
                 ComboBoxEnableOutput.SelectedIndex = AbilitaOutputEnergia.StatoBistabile 'abilita uscita contatore energia = STATO BISTABILE
                 NumericUpDownDigitalOutputEnergyRatio.Value = conUscita
-                NumericUpDownEnergyRatio.Value = oldF17
+                NumericUpDownEnergyRatio.Value = energyRatio
 
             End If
 
@@ -524,8 +522,7 @@ Partial Public Class Procedura_guidata
                 Return False
             End If
 
-            oldF17 = getFloat(buffer, 0)
-            NumericUpDownEnergyReactiveRatio.Value = oldF17
+            NumericUpDownEnergyReactiveRatio.Value = getFloat(buffer, 0)
 
             buffer = mRtu.Read_Holding_Registers(&H208, &H1)
 
@@ -559,8 +556,8 @@ Partial Public Class Procedura_guidata
                 ComboBoxFondoscalaRogowski.SelectedIndex = 1
             End If
             'reimposto i valori letti che sono andati sicuramente persi:
-            numMinInput.Value = oldF8
-            numMaxInput.Value = oldF9
+            numMinInput.Value = inputMin
+            numMaxInput.Value = inputMax
 
             buffer = mRtu.Read_Holding_Registers(&H2E, &H1)
 

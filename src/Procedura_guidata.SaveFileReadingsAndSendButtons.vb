@@ -111,7 +111,7 @@ Partial Public Class Procedura_guidata
 
 
         'SALVATAGGIO rapporto contatore in energia
-        Dim v As Int64 = CDec(NumericUpDownEnergyRatio.Value * 100000)
+        Dim v As Int64 = NumericUpDownEnergyRatio.Value * 100000
 
         ' v is the ratio times 100000, converted implicitly from Decimal to Int64. The conversion
         ' rounds to the nearest integer with ties to even: 0.123456 becomes 12345.6, which is
@@ -120,7 +120,7 @@ Partial Public Class Procedura_guidata
         INI_SCRIVI(f, sezMain, KeyEnergyRatio, CStr(v))
 
         'SALVATAGGIO rapporto contatore in energia reattiva
-        v = CDec(NumericUpDownEnergyReactiveRatio.Value * 100000)
+        v = NumericUpDownEnergyReactiveRatio.Value * 100000
 
         ' v is reused with the same scaling and rounding as the active-energy ratio.
         INI_SCRIVI(f, sezMain, KeyEnergyReactiveRatio, CStr(v))

@@ -225,7 +225,7 @@ Partial Public Class Procedura_guidata
         'con distinzione Rogoski o TA/TV
 
         If ComboBoxRitrasmissione.SelectedIndex = 0 Then                      'tensione
-            If (Me.ComboBoxRogosky.SelectedIndex = 0) Then
+            If (Me.ComboBoxRogosky.SelectedIndex = AbilitaPresenzaTV.NonAttiva) Then
                 ' Tensione - misuratore< dipende dal rapporto trsformazione
                 'TA e TV
 
@@ -240,7 +240,7 @@ Partial Public Class Procedura_guidata
             UpdateValueInLimite(Me.numMaxInput, CSng(600 * Me.NumericUpDownTVRatio.Value))
 
         ElseIf ComboBoxRitrasmissione.SelectedIndex = 1 Then                  'Corrente
-            If (Me.ComboBoxRogosky.SelectedIndex = 0) Then
+            If (Me.ComboBoxRogosky.SelectedIndex = AbilitaPresenzaTV.NonAttiva) Then
                 ' Rogoski Control : max 1000A       (se TA presente uso il suo indice)
                 UpdateLimite(numMinInput, 0, CSng(1000 * CDbl(Me.NumericUpDownTARatio.Value)))
                 UpdateLimite(numMaxInput, 0, CSng(1000 * CDbl(Me.NumericUpDownTARatio.Value)))
@@ -252,7 +252,7 @@ Partial Public Class Procedura_guidata
             UpdateValueInLimite(Me.numMaxInput, CSng(1000 * CDbl(Me.NumericUpDownTARatio.Value)))
 
         ElseIf ComboBoxRitrasmissione.SelectedIndex = 2 Then                  'Potenze
-            If (Me.ComboBoxRogosky.SelectedIndex = 0) Then           'Rogoski - max 600V max 1000A su tutte e tre le fasi e aggiungiamo eventualmente TA e TV
+            If (Me.ComboBoxRogosky.SelectedIndex = AbilitaPresenzaTV.NonAttiva) Then           'Rogoski - max 600V max 1000A su tutte e tre le fasi e aggiungiamo eventualmente TA e TV
                 'trifase
                 'nota non sommata, altro caso imposta tutto
 
@@ -294,7 +294,7 @@ Partial Public Class Procedura_guidata
             End If
 
         ElseIf ComboBoxRitrasmissione.SelectedIndex = 3 Then                  'Cos\phi mono-bifase
-            If (ComboBoxRogosky.SelectedIndex) = 0 Then
+            If (ComboBoxRogosky.SelectedIndex) = AbilitaPresenzaTV.NonAttiva Then
                 ' Cosfì : -1, +1
                 UpdateLimite(numMinInput, -1, 1)
                 UpdateLimite(numMaxInput, -1, 1)
@@ -409,7 +409,7 @@ Partial Public Class Procedura_guidata
 
 
     Private Sub ComboBoxEnableOutput_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxEnableOutput.SelectedIndexChanged
-        If (Me.ComboBoxEnableOutput.SelectedIndex = 0) Then
+        If (Me.ComboBoxEnableOutput.SelectedIndex = AbilitaOutputEnergia.StatoBistabile) Then
 
             Me.LabelDigOut1.Visible = False
             Me.LabelDigOut2.Visible = False
@@ -461,7 +461,7 @@ Partial Public Class Procedura_guidata
         Me.LabelValore_Tot_A.Text = (Me.NumericUpDownInitContatore_Pos_Tot_A.Value - NumericUpDownInitContatore_Neg_A.Value).ToString()
     End Sub
 
-    Private Sub NumericUpDown_Neg_A_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericUpDownInitContatore_Neg_A.ValueChanged
+    Private Sub NumericUpDownInitContatore_Neg_A_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericUpDownInitContatore_Neg_A.ValueChanged
         Me.LabelValore_Tot_A.Text = (Me.NumericUpDownInitContatore_Pos_Tot_A.Value - NumericUpDownInitContatore_Neg_A.Value).ToString()
     End Sub
 
@@ -470,7 +470,7 @@ Partial Public Class Procedura_guidata
     End Sub
 
 
-    Private Sub NumericUpDown_Neg_B_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericUpDownInitContatore_Neg_B.ValueChanged
+    Private Sub NumericUpDownInitContatore_Neg_B_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericUpDownInitContatore_Neg_B.ValueChanged
         Me.LabelValore_Tot_B.Text = (Me.NumericUpDownInitContatore_Pos_Tot_B.Value - NumericUpDownInitContatore_Neg_B.Value).ToString()
     End Sub
 
@@ -479,7 +479,7 @@ Partial Public Class Procedura_guidata
         Me.LabelValore_Tot_C.Text = (Me.NumericUpDownInitContatore_Pos_Tot_C.Value - NumericUpDownInitContatore_Neg_C.Value).ToString()
     End Sub
 
-    Private Sub NumericUpDown_Neg_C_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericUpDownInitContatore_Neg_C.ValueChanged
+    Private Sub NumericUpDownInitContatore_Neg_C_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericUpDownInitContatore_Neg_C.ValueChanged
         Me.LabelValore_Tot_C.Text = (Me.NumericUpDownInitContatore_Pos_Tot_C.Value - NumericUpDownInitContatore_Neg_C.Value).ToString()
     End Sub
 
@@ -619,7 +619,7 @@ Partial Public Class Procedura_guidata
             Me.Label122.Visible = False
             Me.LabelCoefficenteTV.Visible = False
             ' Ratio 1 leaves the 600-based voltage and power limits unscaled. A change fires
-            ' NumericUpDownTV_ValueChanged and recomputes the limits.
+            ' NumericUpDownTVRatio_ValueChanged and recomputes the limits.
             Me.NumericUpDownTVRatio.Value = 1
         Else
             Me.NumericUpDownTVRatio.Visible = True
@@ -638,7 +638,7 @@ Partial Public Class Procedura_guidata
         ' Index 0 keeps the S203TAD group enabled and hides the full-scale choice, reset to index
         ' 1. Any other index locks that group, forces no TA with ratio 5, and shows the full-scale
         ' choice.
-        If Me.ComboBoxRogosky.SelectedIndex = 0 Then
+        If Me.ComboBoxRogosky.SelectedIndex = AbilitaPresenzaTV.NonAttiva Then
             Me.DratefenGroupBoxS203TAD.Enabled = True
             Me.LabelCoefficenteTA.Visible = True
             Me.NumericUpDownTARatio.Visible = True

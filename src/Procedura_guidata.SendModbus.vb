@@ -17,7 +17,7 @@ Partial Public Class Procedura_guidata
     ''' through sendModbusError and returns False; sh = False silences both the success and the
     ''' error message.
     ''' </summary>
-    Public Function sendModbus(ByRef pBar1 As System.Windows.Forms.ProgressBar, Optional ByVal sh As Boolean = True) As Boolean
+    Public Function sendModbus(ByRef pBar As System.Windows.Forms.ProgressBar, Optional ByVal sh As Boolean = True) As Boolean
 
         Dim readData(-1) As Integer
         Dim tmpArray(-1) As Integer
@@ -26,7 +26,7 @@ Partial Public Class Procedura_guidata
         Try
 
             Comm.SerialOpen()
-            pBar1.Value = 15
+            pBar.Value = 15
 
             '******************* TIPO USCITA INGRESSO/USCITA ***********
             ReDim tmpArray(1)
@@ -57,7 +57,7 @@ Partial Public Class Procedura_guidata
                 Return False
             End If
 
-            pBar1.Value = 20
+            pBar.Value = 20
 
             '******************* CONFIGURAZIONI GENERALI ***********
 
@@ -95,7 +95,7 @@ Partial Public Class Procedura_guidata
                 End If
             End If
 
-            pBar1.Value = 25
+            pBar.Value = 25
 
             ReDim tmpArray(14)
 
@@ -129,7 +129,7 @@ Partial Public Class Procedura_guidata
                 Return False
             End If
 
-            pBar1.Value = 30
+            pBar.Value = 30
 
             ReDim tmpArray(4)
 
@@ -144,7 +144,7 @@ Partial Public Class Procedura_guidata
                 Return False
             End If
 
-            pBar1.Value = 35
+            pBar.Value = 35
 
             ' Digital output configuration
             tmpArray(0) = ComboBoxContatoreInDigOut.SelectedIndex
@@ -193,7 +193,7 @@ Partial Public Class Procedura_guidata
                 Return False
             End If
 
-            pBar1.Value = 40
+            pBar.Value = 40
 
             ' Reset contatore
             If ComboBoxReinitContatore.SelectedIndex <> 0 Then
@@ -219,7 +219,7 @@ Partial Public Class Procedura_guidata
                 ' preset.
                 Threading.Thread.Sleep(500)
 
-                pBar1.Value = 45
+                pBar.Value = 45
 
                 ' Inizializzazione contatori
                 h64 = NumericUpDownInitContatore_Neg_A.Value
@@ -240,7 +240,7 @@ Partial Public Class Procedura_guidata
 
                 Threading.Thread.Sleep(500)
 
-                pBar1.Value = 50
+                pBar.Value = 50
 
                 ' Inizializzazione contatori
                 h64 = NumericUpDownInitContatore_Pos_Tot_B.Value
@@ -261,7 +261,7 @@ Partial Public Class Procedura_guidata
 
                 Threading.Thread.Sleep(500)
 
-                pBar1.Value = 55
+                pBar.Value = 55
 
                 ' Inizializzazione contatori
                 h64 = NumericUpDownInitContatore_Neg_B.Value
@@ -282,7 +282,7 @@ Partial Public Class Procedura_guidata
 
                 Threading.Thread.Sleep(500)
 
-                pBar1.Value = 60
+                pBar.Value = 60
 
                 ' Inizializzazione contatori
                 h64 = NumericUpDownInitContatore_Pos_Tot_C.Value
@@ -303,7 +303,7 @@ Partial Public Class Procedura_guidata
 
                 Threading.Thread.Sleep(500)
 
-                pBar1.Value = 65
+                pBar.Value = 65
 
                 ' Inizializzazione contatori
                 h64 = NumericUpDownInitContatore_Neg_C.Value
@@ -336,7 +336,7 @@ Partial Public Class Procedura_guidata
                     Return False
                 End If
 
-                pBar1.Value = 70
+                pBar.Value = 70
                 readData = mRtu.Write_Single_Register(130, 47834)
                 If readData.Length = 0 Then
                     sendModbusError(Nothing, sh)
@@ -355,7 +355,7 @@ Partial Public Class Procedura_guidata
                     Return False
                 End If
 
-                pBar1.Value = 75
+                pBar.Value = 75
                 readData = mRtu.Write_Single_Register(130, 47837)
                 If readData.Length = 0 Then
                     sendModbusError(Nothing, sh)
@@ -374,7 +374,7 @@ Partial Public Class Procedura_guidata
                     Return False
                 End If
 
-                pBar1.Value = 80
+                pBar.Value = 80
                 readData = mRtu.Write_Single_Register(130, 47835)
                 If readData.Length = 0 Then
                     sendModbusError(Nothing, sh)
@@ -393,7 +393,7 @@ Partial Public Class Procedura_guidata
                     Return False
                 End If
 
-                pBar1.Value = 85
+                pBar.Value = 85
                 readData = mRtu.Write_Single_Register(130, 47838)
                 If readData.Length = 0 Then
                     sendModbusError(Nothing, sh)
@@ -412,7 +412,7 @@ Partial Public Class Procedura_guidata
                     Return False
                 End If
 
-                pBar1.Value = 90
+                pBar.Value = 90
                 readData = mRtu.Write_Single_Register(130, 47836)
                 If readData.Length = 0 Then
                     sendModbusError(Nothing, sh)
@@ -431,7 +431,7 @@ Partial Public Class Procedura_guidata
                     Return False
                 End If
 
-                pBar1.Value = 95
+                pBar.Value = 95
                 readData = mRtu.Write_Single_Register(130, 47839)
                 If readData.Length = 0 Then
                     sendModbusError(Nothing, sh)
@@ -522,7 +522,7 @@ Partial Public Class Procedura_guidata
             'Non riesco a fare partire il close
             readData = mRtu.Write_Single_Register(130, &HDEAD)
 
-            pBar1.Value = 100
+            pBar.Value = 100
 
             mCom.Serial_Close()
 

@@ -488,11 +488,9 @@ Partial Public Class Procedura_guidata
 
 #Region "Procedura_guidata - Gestione HOME"
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonHome.Click
+    Private Sub ButtonHome_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonHome.Click
         Try
 
-            Dim statotemp As Schermata
-            statotemp = stato
             ' Both timers are stopped before the page changes, so neither keeps working in the
             ' background on the connection page.
             TimerTestCFG.Stop()
@@ -537,8 +535,7 @@ Partial Public Class Procedura_guidata
 
             Dim fullName As String = Application.StartupPath + "\" + "SerialBootloader.exe"
             Dim strArguments As String = ""
-            Dim startInfo As New System.Diagnostics.ProcessStartInfo()
-            Dim processStarter As New Diagnostics.Process()
+            Dim processStarter As Diagnostics.Process
 
             processStarter = Process.Start(New ProcessStartInfo(fullName, strArguments))
 
@@ -636,7 +633,7 @@ Partial Public Class Procedura_guidata
             Else
                 Return False
             End If
-        Catch generatedExceptionName As Exception
+        Catch ex As Exception
             Comm.SerialClose()
             Return False
         End Try
@@ -678,7 +675,7 @@ Partial Public Class Procedura_guidata
             Else
                 Return False
             End If
-        Catch generatedExceptionName As Exception
+        Catch ex As Exception
             If mCom.Serial_isOpen Then mCom.Serial_Close()
             Return False
         End Try

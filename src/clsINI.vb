@@ -133,14 +133,12 @@ Public Class clsINI
                             For k = INIContents.Length - 1 To j + 1 Step -1
                                 INIContents(k) = INIContents(k - 1)
                             Next
-                            Dim newKey As String = KeyName & "=" & TheValue
-                            INIContents(j) = newKey
+                            INIContents(j) = KeyName & "=" & TheValue
                             IO.File.WriteAllLines(INIPath, INIContents)
                             Exit Sub
                         ElseIf Cnt.IndexOf("=") <> -1 Then
                             If getKey(Cnt) = KeyName Then
-                                Dim newKey As String = KeyName & "=" & TheValue
-                                INIContents(j) = newKey
+                                INIContents(j) = KeyName & "=" & TheValue
                                 IO.File.WriteAllLines(INIPath, INIContents)
                                 Exit Sub
                             End If
@@ -201,7 +199,6 @@ Public Class clsINI
     End Function
 
     Shared Function INI_LEGGI(ByVal pstrFile As String, ByVal pstrSezione As String) As String()
-        Dim ris() As String = New String() {}
         Return INIRead(pstrFile, pstrSezione)
     End Function
 #End Region

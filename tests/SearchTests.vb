@@ -23,8 +23,7 @@ Public Class SearchTests
             ports.Add("COM" & meters.Count & "=127.0.0.1:" & m.Port)
         Next
         Environment.SetEnvironmentVariable("CONTROLLI_PORTS", String.Join(";", ports))
-        Dim fwCode As Procedura_guidata.VerificaFwCode = If(checkFwCode, New Procedura_guidata.VerificaFwCode(Function(v) v >= 2400), Nothing)
-        Dim c As New ClassSeriale(New Controlli.clsSeriale(), New Controlli.clsModbus(), Function(v) v = 20224, fwCode, 40001, 40901)
+        Dim c As New ClassSeriale(New Controlli.clsSeriale(), New Controlli.clsModbus(), Function(v) v = 20224, If(checkFwCode, New Procedura_guidata.VerificaFwCode(Function(v) v >= 2400), Nothing), 40001, 40901)
         AddHandler c.Evento_DispositivoTrovato, AddressOf Trovato
         AddHandler c.Evento_DispositivoNonTrovato, Sub() notFound = True
         Return c
